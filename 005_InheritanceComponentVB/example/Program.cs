@@ -1,0 +1,13 @@
+using System;
+
+// Prints the time with and without seconds, then the reporter's own description.
+class Program
+{
+    static void Main()
+    {
+        InheritanceComponentVB.TimeReporter reporter = new InheritanceComponentVB.TimeReporter();
+        Console.WriteLine(reporter.GetTime(true));
+        Console.WriteLine(reporter.GetTime(false));
+        Console.WriteLine(reporter);
+    }
+}
